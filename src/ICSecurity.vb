@@ -1,0 +1,3 @@
+Public Class ICSecurity
+
+End Class
