@@ -505,9 +505,9 @@ Public Class clsData
     Private Function GetCountStatuswise(ByVal Emirates As String, ByVal Area As String, ByVal Building As String, ByVal Floor As String, ByVal OfficeNo As String, ByVal Status As Integer, ByRef ErrorDesc As String, ByRef _Db As NorleTixsEntities) As Integer
         Dim _Res As List(Of NorleTixRegister)
         Try
-            ' Rows with this exact Status are loaded first and then narrowed in memory. Passing 0
-            ' filters on Status = 0 like any other value.
-            _Res = _Db.NorleTixRegisters.Where(Function(o) o.Status = Status).ToList
+            ' Rows with this Status are loaded first and then narrowed in memory. Passing 0
+            ' loads every status, as it does in GetAssetsList.
+            _Res = _Db.NorleTixRegisters.Where(Function(o) Status = 0 OrElse o.Status = Status).ToList
             ' Only "All" skips the city filter, while an empty string still filters on it. The
             ' lower levels skip on either "All" or empty.
             If Emirates = "All" Then
