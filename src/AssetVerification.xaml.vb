@@ -15,9 +15,15 @@ Public Class AssetVerification
     ''' </summary>
     Private _Statuses As New List(Of Bas_Status)
     Private _sr As SpeechRecognizer
+    Public Sub New()
+        InitializeComponent()
+    End Sub
     Private Sub AssetVerification_Loaded(sender As Object, e As System.Windows.RoutedEventArgs) Handles Me.Loaded
         PopulateData()
         RefreshStatus()
+        _sr = New SpeechRecognizer
+        _sr.LoadGrammar(New Grammar(New GrammarBuilder("Listen to Description")))
+        AddHandler _sr.SpeechRecognized, AddressOf SR_SpeechRecognized
     End Sub
 #Region "Data Population"
     Private Sub PopulateData()
