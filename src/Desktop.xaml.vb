@@ -67,7 +67,7 @@ Public Class Desktop
         Return RetVal
     End Function
     Private Sub Button1_Click(sender As Object, e As RoutedEventArgs) Handles Button1.Click
-
+        ShowReport(ReportType.Graph)
     End Sub
 
 
@@ -97,6 +97,7 @@ Public Class Desktop
                 For Each item In Records
                     RecrodToView.Add(New PieItemSource(item.Key, item.Value))
                 Next
+                lstGraph.ItemsSource = RecrodToView
             Case ReportType.AllReport
                 Dim Records As Dictionary(Of String, String) = objData.GetAssetsCount(objSearchCriteria._City, objSearchCriteria._Location, objSearchCriteria._Building, objSearchCriteria._Floor, objSearchCriteria._Office, oError)
                 Dim RecrodToView As New List(Of PieItemSource)
@@ -121,6 +122,7 @@ Public Class Desktop
         Dim ListOfCity As List(Of String) = objData.GetCities(oError)
 
         cboCity.Items.Clear()
+        cboCity.Items.Add("All")
         For Each item In ListOfCity
             cboCity.Items.Add(item)
         Next
@@ -137,6 +139,7 @@ Public Class Desktop
         Dim objData As New clsData
         Dim ListofLocation As List(Of String) = objData.GetLocations(cboCity.SelectedItem.ToString, oError)
         cboLocation.Items.Clear()
+        cboLocation.Items.Add("All")
         For Each item In ListofLocation
             cboLocation.Items.Add(item)
         Next
@@ -153,6 +156,7 @@ Public Class Desktop
         Dim objData As New clsData
         Dim ListofBuilding As List(Of String) = objData.GetBuildings(cboCity.SelectedItem.ToString, cboLocation.SelectedItem.ToString, oError)
         cboBuilding.Items.Clear()
+        cboBuilding.Items.Add("All")
         For Each item In ListofBuilding
             cboBuilding.Items.Add(item)
         Next
@@ -166,6 +170,7 @@ Public Class Desktop
         Dim objData As New clsData
         Dim ListofFloor As List(Of String) = objData.GetFloors(cboCity.SelectedItem.ToString, cboLocation.SelectedItem.ToString, cboBuilding.SelectedItem.ToString, oError)
         cboFloor.Items.Clear()
+        cboFloor.Items.Add("All")
         For Each item In ListofFloor
             cboFloor.Items.Add(item)
         Next
@@ -178,6 +183,7 @@ Public Class Desktop
         Dim objData As New clsData
         Dim ListofOffice As List(Of String) = objData.GetOffice(cboCity.SelectedItem.ToString, cboLocation.SelectedItem.ToString, cboBuilding.SelectedItem.ToString, cboFloor.SelectedItem.ToString, oError)
         cboOffice.Items.Clear()
+        cboOffice.Items.Add("All")
         For Each item In ListofOffice
             cboOffice.Items.Add(item)
         Next
