@@ -1,3 +1,3 @@
-Public Interface ISecurity
-    Function AuthenticateUser(ByVal UserName As String, ByVal UserPassword As String, ByRef UserInformation As UserInformation, ByRef ErrorDesc As String) As Boolean
-End Interface
+Public Class ICSecurity
+
+End Class
