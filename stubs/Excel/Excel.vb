@@ -84,12 +84,7 @@ Namespace Microsoft.Office.Interop.Excel
         ''' <summary>
         ''' Row and column start at 1, as in Excel.
         ''' </summary>
-        Public Property Cells(ByVal Row As Integer, ByVal Column As Integer) As Object
-            Get
-                Dim Value As Object = Nothing
-                Values.TryGetValue(Tuple.Create(Row, Column), Value)
-                Return Value
-            End Get
+        Public WriteOnly Property Cells(ByVal Row As Integer, ByVal Column As Integer) As Object
             Set(ByVal Value As Object)
                 Values(Tuple.Create(Row, Column)) = Value
             End Set
