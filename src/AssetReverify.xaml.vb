@@ -43,14 +43,14 @@ Partial Public Class AssetReverify
                         If oldassetstatus IsNot Nothing Then
                             Dim intStatus As Integer? = oldassetstatus.Status
                             ' The mapping to 2 only feeds the pending check below. ShowStatus
-                            ' still gets the raw Status. A null Status fails both comparisons, so
-                            ' no notice is shown.
+                            ' still gets the raw Status, 0 when it is null, which matches no
+                            ' status. A null Status fails both comparisons, so no notice is shown.
                             If intStatus > 110 Then
                                 intStatus = 2
                             End If
                             ' Status is set before ShowMasterRecord so that a NotRequired record
                             ' ends up showing status 50.
-                            ShowStatus(oldassetstatus.Status, False)
+                            ShowStatus(oldassetstatus.Status.GetValueOrDefault, False)
                             ShowMasterRecord(oldassetstatus)
                             If intStatus = 1 Then
                                 MessageBox.Show("Asset is pending")

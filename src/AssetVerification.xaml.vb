@@ -298,6 +298,9 @@ Public Class AssetVerification
                         End If
                     End If
 
+                Else
+                    ' The lookup failed; ErrMes holds its error.
+                    MessageBox.Show(ErrMes)
                 End If
             End If
         End If
@@ -471,9 +474,9 @@ Public Class AssetVerification
         Dim objData As New clsData
         Dim ErrorMsg As String = String.Empty
 
-        ' Both category boxes must have a selection here, because ToString is called on each
-        ' SelectedItem.
-        Dim Success As Boolean = objData.UpdateAssetInfo(cboMajorCategory.SelectedItem.ToString, cboMinorCategory.SelectedItem.ToString, txtDescription.Text, txtSerialNumber.Text, txtID.Text, ErrorMsg)
+        ' A category box with no selection (a blank category, or one not in the list) gives an
+        ' empty string.
+        Dim Success As Boolean = objData.UpdateAssetInfo(Convert.ToString(cboMajorCategory.SelectedItem), Convert.ToString(cboMinorCategory.SelectedItem), txtDescription.Text, txtSerialNumber.Text, txtID.Text, ErrorMsg)
         RefreshReports()
         If Not Success Then
             MessageBox.Show(ErrorMsg)

@@ -6,15 +6,15 @@ Imports System.Windows
 
 Public Class clsExcel
     Public Sub ExportToExcel(ByVal OutputFilePath As String, ByVal Records As List(Of NorleTixRegister))
+        Dim oXL As Excel.Application
+        Dim oWB As Excel.Workbook
+        Dim oSheet As Excel.Worksheet
+        Dim OldCulture As System.Globalization.CultureInfo = Thread.CurrentThread.CurrentCulture
         Try
-            Dim oXL As Excel.Application
-            Dim oWB As Excel.Workbook
-            Dim oSheet As Excel.Worksheet
             Dim row As Integer = 0
             Dim record As Integer = 0
 
-            ' Switched to en-US before any Excel call. The culture is not restored, so it stays on
-            ' this thread after the method returns.
+            ' Switched to en-US before any Excel call, and restored when the export ends.
             Thread.CurrentThread.CurrentCulture = System.Globalization.CultureInfo.CreateSpecificCulture("en-US")
 
 
@@ -84,8 +84,16 @@ Public Class clsExcel
             MessageBox.Show("Export done successfully!")
 
         Catch ex As System.Exception
-            ' No exception escapes; the caller only sees this message.
+            ' No exception escapes; the caller only sees this message. Excel is closed here too,
+            ' so a failed export leaves no hidden Excel running.
+            If oWB IsNot Nothing Then oWB.Close(False)
+            If oXL IsNot Nothing Then oXL.Quit()
+            ReleaseObject(oSheet)
+            ReleaseObject(oWB)
+            ReleaseObject(oXL)
             MessageBox.Show(ex.Message, "Warning", MessageBoxButton.OK)
+        Finally
+            Thread.CurrentThread.CurrentCulture = OldCulture
         End Try
 
     End Sub

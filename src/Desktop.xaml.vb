@@ -130,8 +130,8 @@ Public Class Desktop
 
     ''' <summary>
     ''' Clearing a child combo's Items fires that combo's SelectionChanged with no selection. The
-    ''' Nothing test makes that handler return at once. Only the next level down is refilled, and
-    ''' choosing "All" leaves the lower lists as they were.
+    ''' Nothing test makes that handler return at once. Only the next level down is refilled, the
+    ''' levels below it are emptied, and choosing "All" leaves the lower lists as they were.
     ''' </summary>
     Private Sub cboCity_SelectionChanged(sender As Object, e As SelectionChangedEventArgs) Handles cboCity.SelectionChanged
         If cboCity.SelectedItem Is Nothing OrElse cboCity.SelectedItem.ToString = String.Empty OrElse cboCity.SelectedItem.ToString = "All" Then Exit Sub
@@ -139,6 +139,9 @@ Public Class Desktop
         Dim objData As New clsData
         Dim ListofLocation As List(Of String) = objData.GetLocations(cboCity.SelectedItem.ToString, oError)
         cboLocation.Items.Clear()
+        cboBuilding.Items.Clear()
+        cboFloor.Items.Clear()
+        cboOffice.Items.Clear()
         cboLocation.Items.Add("All")
         For Each item In ListofLocation
             cboLocation.Items.Add(item)
@@ -156,6 +159,8 @@ Public Class Desktop
         Dim objData As New clsData
         Dim ListofBuilding As List(Of String) = objData.GetBuildings(cboCity.SelectedItem.ToString, cboLocation.SelectedItem.ToString, oError)
         cboBuilding.Items.Clear()
+        cboFloor.Items.Clear()
+        cboOffice.Items.Clear()
         cboBuilding.Items.Add("All")
         For Each item In ListofBuilding
             cboBuilding.Items.Add(item)
@@ -170,6 +175,7 @@ Public Class Desktop
         Dim objData As New clsData
         Dim ListofFloor As List(Of String) = objData.GetFloors(cboCity.SelectedItem.ToString, cboLocation.SelectedItem.ToString, cboBuilding.SelectedItem.ToString, oError)
         cboFloor.Items.Clear()
+        cboOffice.Items.Clear()
         cboFloor.Items.Add("All")
         For Each item In ListofFloor
             cboFloor.Items.Add(item)

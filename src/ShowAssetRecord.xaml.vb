@@ -147,7 +147,7 @@ Public Class ShowAssetRecord
 
             End If
             ' For status 5, the history comes from the pending ReconsileNorleTixRegisters rows for
-            ' this AssetNo.
+            ' this AssetNo, one after another.
             If _Rec.Status = 5 Then
                 Using entity = New NorleTixsEntities
                     Dim pendings = From o In entity.ReconsileNorleTixRegisters Where o.AssetNo = _Rec.AssetNo
@@ -161,7 +161,7 @@ Public Class ShowAssetRecord
                                                             item.Floor,
                                                             item.OfficeNumber,
                                                             item.ActionTimeStamp)
-                        txtShowInfo.Text = info
+                        txtShowInfo.Text &= info & vbCrLf
 
                     Next
                 End Using
