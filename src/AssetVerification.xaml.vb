@@ -44,8 +44,8 @@ Public Class AssetVerification
             Dim vLocations As List(Of String) = objData.GetLocations(cboCity.SelectedItem.ToString, ErrorMsg)
             cboLocation.Items.Clear()
 
-            For Each city As String In vLocations
-                Me.cboLocation.Items.Add(city)
+            For Each location As String In vLocations
+                Me.cboLocation.Items.Add(location)
             Next
 
         End If
@@ -60,11 +60,11 @@ Public Class AssetVerification
         If cboLocation.SelectedItem.ToString <> String.Empty Then
             Dim ErrorMsg As String = String.Empty
             Dim objData As New clsData
-            Dim vLocations As List(Of String) = objData.GetBuildings(cboCity.SelectedItem.ToString, cboLocation.SelectedItem.ToString, ErrorMsg)
+            Dim vBuildings As List(Of String) = objData.GetBuildings(cboCity.SelectedItem.ToString, cboLocation.SelectedItem.ToString, ErrorMsg)
             cboBuilding.Items.Clear()
 
-            For Each city As String In vLocations
-                Me.cboBuilding.Items.Add(city)
+            For Each building As String In vBuildings
+                Me.cboBuilding.Items.Add(building)
             Next
 
         End If
@@ -77,11 +77,11 @@ Public Class AssetVerification
         If cboBuilding.SelectedItem.ToString <> String.Empty Then
             Dim ErrorMsg As String = String.Empty
             Dim objData As New clsData
-            Dim vLocations As List(Of String) = objData.GetFloors(cboCity.SelectedItem.ToString, cboLocation.SelectedItem.ToString, cboBuilding.SelectedItem.ToString, ErrorMsg)
+            Dim vFloors As List(Of String) = objData.GetFloors(cboCity.SelectedItem.ToString, cboLocation.SelectedItem.ToString, cboBuilding.SelectedItem.ToString, ErrorMsg)
             cboFloor.Items.Clear()
 
-            For Each city As String In vLocations
-                Me.cboFloor.Items.Add(city)
+            For Each floor As String In vFloors
+                Me.cboFloor.Items.Add(floor)
             Next
 
         End If
@@ -98,8 +98,8 @@ Public Class AssetVerification
             Dim vOffice As List(Of String) = objData.GetOffice(cboCity.SelectedItem.ToString, cboLocation.SelectedItem.ToString, cboBuilding.SelectedItem.ToString, cboFloor.SelectedItem.ToString, ErrorMsg)
             cboOffice.Items.Clear()
 
-            For Each city As String In vOffice
-                Me.cboOffice.Items.Add(city)
+            For Each office As String In vOffice
+                Me.cboOffice.Items.Add(office)
             Next
         End If
     End Sub
@@ -150,10 +150,10 @@ Public Class AssetVerification
 
                 Dim vMajor As String = cboMajorCategory.SelectedItem.ToString
 
-                Dim ListMajor As IQueryable(Of String) = (From o In ctx.NorleTixRegisters
+                Dim ListMinor As IQueryable(Of String) = (From o In ctx.NorleTixRegisters
                                                           Where o.MajorCategory = vMajor
                                                           Select o.MinorCategory).Distinct
-                For Each item As String In ListMajor
+                For Each item As String In ListMinor
                     cboMinorCategory.Items.Add(item)
                 Next
             End Using

@@ -32,15 +32,15 @@ Public Class clsData
             Using _Db As New NorleTixsEntities
 
 
-                Dim Cities = (From o In _Db.NorleTixRegisters
+                Dim AreaNames = (From o In _Db.NorleTixRegisters
                                 Where o.Emirates = City
                                 Select o.Area).Distinct
 
                 ' Count and ToList each run the query, so the database is queried twice. No rows
                 ' gives Nothing, while an exception leaves the empty list created above. Callers
                 ' see Nothing both here and when input is missing.
-                If Cities.Count > 0 Then
-                    Areas = Cities.ToList
+                If AreaNames.Count > 0 Then
+                    Areas = AreaNames.ToList
                 Else
                     Areas = Nothing
                 End If
@@ -65,12 +65,12 @@ Public Class clsData
             Using _Db As New NorleTixsEntities
 
 
-                Dim Cities = (From o In _Db.NorleTixRegisters
+                Dim BuildingNames = (From o In _Db.NorleTixRegisters
                                 Where o.Emirates = City AndAlso o.Area = Area
                                 Select o.Building).Distinct
 
-                If Cities.Count > 0 Then
-                    Buildings = Cities.ToList
+                If BuildingNames.Count > 0 Then
+                    Buildings = BuildingNames.ToList
                 Else
                     Buildings = Nothing
                 End If
@@ -95,12 +95,12 @@ Public Class clsData
             Using _Db As New NorleTixsEntities
 
 
-                Dim Cities = (From o In _Db.NorleTixRegisters
+                Dim FloorNames = (From o In _Db.NorleTixRegisters
                                 Where o.Emirates = City AndAlso o.Area = Area AndAlso o.Building = Building
                                 Select o.Floor).Distinct
 
-                If Cities.Count > 0 Then
-                    Floors = Cities.ToList
+                If FloorNames.Count > 0 Then
+                    Floors = FloorNames.ToList
                 Else
                     Floors = Nothing
                 End If
@@ -125,15 +125,15 @@ Public Class clsData
             Using _Db As New NorleTixsEntities
 
 
-                Dim Cities = (From o In _Db.NorleTixRegisters
+                Dim OfficeNumbers = (From o In _Db.NorleTixRegisters
                                 Where o.Emirates = City _
                                         AndAlso o.Area = Area _
                                         AndAlso o.Building = Building _
                                         AndAlso o.Floor = Floor
                                 Select o.OfficeNumber).Distinct
 
-                If Cities.Count > 0 Then
-                    Offices = Cities.ToList
+                If OfficeNumbers.Count > 0 Then
+                    Offices = OfficeNumbers.ToList
                 Else
                     Offices = Nothing
                 End If
