@@ -6,12 +6,11 @@ Imports System.Windows
 
 Public Class clsExcel
     Public Sub ExportToExcel(ByVal OutputFilePath As String, ByVal Records As List(Of NorleTixRegister))
-        Dim oXL As Excel.Application
-        Dim oWB As Excel.Workbook
-        Dim oSheet As Excel.Worksheet
+        Dim oXL As Excel.Application = Nothing
+        Dim oWB As Excel.Workbook = Nothing
+        Dim oSheet As Excel.Worksheet = Nothing
         Dim OldCulture As System.Globalization.CultureInfo = Thread.CurrentThread.CurrentCulture
         Try
-            Dim row As Integer = 0
             Dim record As Integer = 0
 
             ' Switched to en-US before any Excel call, and restored when the export ends.
@@ -24,9 +23,6 @@ Public Class clsExcel
 
 
             oSheet = CType(oWB.Worksheets(1), Worksheet)
-
-            row = 0
-            record = 0
 
 
             oSheet.Cells(1, 1) = "Emirates"

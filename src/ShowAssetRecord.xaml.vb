@@ -57,11 +57,6 @@ Public Class ShowAssetRecord
 
     Private Sub populateCombo()
         Using entity = New NorleTixsEntities
-            Dim auth As String = txtemirates.Text
-            Dim area As String = txtLocation.Text
-            Dim building As String = txtBuilding.Text
-            Dim floor As String = txtFloor.Text
-            Dim office As String = txtOfficeNo.Text
             
 
 
@@ -341,11 +336,6 @@ Public Class ShowAssetRecord
         End If
         If cboMajorCategory.SelectedItem.ToString <> String.Empty Then
             Using entity = New NorleTixsEntities
-                Dim auth As String = txtemirates.Text
-                Dim area As String = txtLocation.Text
-                Dim building As String = txtBuilding.Text
-                Dim floor As String = txtFloor.Text
-                Dim office As String = txtOfficeNo.Text
                 Dim MajorCode As String = cboMajorCategory.SelectedItem.ToString
                 For Each item In (From o In entity.NorleTixRegisters Where o.MajorCategory = MajorCode Select o.MinorCategory).Distinct
 

@@ -359,8 +359,7 @@ Public Class clsData
         Dim lstStatus As New List(Of Bas_Status)
         Try
             Using _Db As New NorleTixsEntities
-                Dim Statuses = (From o In _Db.Bas_Status Select o).ToList
-                lstStatus = Statuses
+                lstStatus = (From o In _Db.Bas_Status Select o).ToList
             End Using
         Catch ex As Exception
             ' This is the only method here that reports failure through a message box instead of
