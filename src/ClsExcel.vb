@@ -81,9 +81,13 @@ Public Class clsExcel
 
         Catch ex As System.Exception
             ' No exception escapes; the caller only sees this message. Excel is closed here too,
-            ' so a failed export leaves no hidden Excel running.
-            If oWB IsNot Nothing Then oWB.Close(False)
-            If oXL IsNot Nothing Then oXL.Quit()
+            ' so a failed export leaves no hidden Excel running. The failure may have come from
+            ' closing it already, so errors here are ignored, as in ReleaseObject.
+            Try
+                If oWB IsNot Nothing Then oWB.Close(False)
+                If oXL IsNot Nothing Then oXL.Quit()
+            Catch
+            End Try
             ReleaseObject(oSheet)
             ReleaseObject(oWB)
             ReleaseObject(oXL)
